@@ -9,7 +9,7 @@ Public Class Form1
     ''' Any box change resends all eight lines: CheckBox n sets bit n-1, so boxes 1 and 8 give
     ''' &amp;H81.
     ''' </summary>
-    Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged, CheckBox7.CheckedChanged, CheckBox6.CheckedChanged, CheckBox5.CheckedChanged, CheckBox4.CheckedChanged, CheckBox3.CheckedChanged, CheckBox2.CheckedChanged, CheckBox1.CheckedChanged
+    Private Sub CheckBoxes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged, CheckBox7.CheckedChanged, CheckBox6.CheckedChanged, CheckBox5.CheckedChanged, CheckBox4.CheckedChanged, CheckBox3.CheckedChanged, CheckBox2.CheckedChanged, CheckBox1.CheckedChanged
         Dim state As Byte = 0
         If CheckBox1.Checked Then state = state Or &H1
         If CheckBox2.Checked Then state = state Or &H2
